@@ -1,0 +1,6 @@
+''' <summary>
+''' Joins the Partial CreateTicket declaration; InitializeComponent builds its controls.
+''' </summary>
+Class CreateTicket
+
+End Class
