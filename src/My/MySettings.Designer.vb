@@ -31,5 +31,23 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("Host=localhost;Username=briralin;Password=briralin;Database=briralin")> _
+        Public ReadOnly Property ConnectionString() As String
+            Get
+                Return CType(Me("ConnectionString"), String)
+            End Get
+        End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.BRIRALIN.My.MySettings
+            Get
+                Return Global.BRIRALIN.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
