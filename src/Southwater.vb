@@ -143,9 +143,8 @@ Public Class Southwater
         tbxCompanyName.Text = list(1)
         tbxAddress.Text = list(2)
         tbxCity.Text = list(3)
-        ' A stored state of 0 selects entry 59 instead of the first entry.
         If list(4) = 0 Then
-            cbxState.SelectedIndex = 59
+            cbxState.SelectedIndex = 0
         Else
             cbxState.SelectedIndex = list(4)
             Dim index As Integer
@@ -176,12 +175,6 @@ Public Class Southwater
         varabiles(6) = tbxPostal.Text
         varabiles(7) = tbxPhone.Text
 
-
-        varabiles(3) = Replace(varabiles(3), "'", "''") 'In case there is an "'" in the name
-        varabiles(4) = Replace(varabiles(4), "'", "''") 'In case there is an "'" in the name
-        varabiles(5) = Replace(varabiles(5), "'", "''") 'In case there is an "'" in the name
-        varabiles(6) = Replace(varabiles(6), "'", "''") 'In case there is an "'" in the name
-        varabiles(7) = Replace(varabiles(7), "'", "''") 'In case there is an "'" in the name
 
         Dim DataAccess As New DataAccess
         ' The ID label is filled only by selecting a supplier, and it must hold a number for the
