@@ -38,7 +38,7 @@ Partial Class CreateTicket
         'cbxContact
         '
         Me.cbxContact.FormattingEnabled = True
-        Me.cbxContact.Items.AddRange(New Object() {"High", "Medium", "Low"})
+        Me.cbxSeverity.Items.AddRange(New Object() {"High", "Medium", "Low"})
         Me.cbxContact.Location = New System.Drawing.Point(86, 12)
         Me.cbxContact.Name = "cbxContact"
         Me.cbxContact.Size = New System.Drawing.Size(125, 21)
