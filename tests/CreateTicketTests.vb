@@ -1,4 +1,4 @@
-' Windows Forms under Mono takes one form at a time, so test classes don't run in parallel.
+' Mono's Windows Forms crashes the test host when two test classes build forms at once, so they run in turn.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class CreateTicketTests
