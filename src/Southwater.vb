@@ -1,12 +1,12 @@
 Public Class Southwater
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butAddNew.Click
+    Private Sub butAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butAddNew.Click
         clear()
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Southwater_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The drop-downs are filled first because later steps set their indexes.
         LoadComboBoxes()
         LoadSuppliers()
