@@ -7,7 +7,6 @@ Imports Npgsql
 Public Class SouthwaterTests
     Implements IDisposable
 
-    Private Const ConnectionString As String = "Host=localhost;Username=briralin;Password=briralin;Database=briralin"
     Private ReadOnly Tag As String = "Test" & Guid.NewGuid().ToString("N").Substring(0, 8)
     Private ReadOnly Captions As New List(Of String)
     Private ReadOnly Window As New Southwater()
@@ -19,7 +18,7 @@ Public Class SouthwaterTests
 
     Private Shared Function Rows(ByVal sql As String, ByVal ParamArray values() As Object) As List(Of Object)
         Dim result As New List(Of Object)
-        Using connection As New NpgsqlConnection(ConnectionString)
+        Using connection As New NpgsqlConnection(Global.BRIRALIN.My.Settings.ConnectionString)
             connection.Open()
             Dim command As New NpgsqlCommand(sql, connection)
             For i = 0 To values.Length - 1
