@@ -14,4 +14,6 @@ if [ "$(sql "SELECT 1 FROM pg_database WHERE datname = 'briralin'")" != 1 ]; the
     sql "CREATE DATABASE briralin OWNER briralin"
     PGPASSWORD=briralin psql -q -h localhost -U briralin -d briralin -v ON_ERROR_STOP=1 -f src/Schema.sql
 fi
-xvfb-run -a dotnet test tests
+# -ac: the X server takes clients without a cookie, so a host name that changes during the run
+# (as on a machine that has just booted) doesn't shut the tests out of the display.
+xvfb-run -a -s "-ac -screen 0 1280x1024x24" dotnet test tests
